@@ -27,7 +27,7 @@ database() {
         runuser -u postgres -- psql -c "CREATE ROLE emr LOGIN PASSWORD 'emr'"
         runuser -u postgres -- psql -c "CREATE DATABASE hospital OWNER emr"
     fi
-    PGPASSWORD=emr psql -q -h localhost -U emr -d hospital -f src/App_Data/schema.sql
+    PGPASSWORD=emr PGOPTIONS="-c client_min_messages=warning" psql -q -h localhost -U emr -d hospital -f src/App_Data/schema.sql
 }
 
 start() {

@@ -36,7 +36,8 @@ Public Class PendingMedicineRequisitionTests
     <InlineData("01/03/1901", "31-03-1901", "Enter the To Date as dd/mm/yyyy.")>
     Public Async Function ShowWithABadDateListsNothingAndSaysWhichDate(fromDate As String, toDate As String, message As String) As Task
         Using New TestRequisitions()
-            Dim response As String = Await ShowAsync(fromDate, toDate)
+            ' After a list of the range, the bad date clears it.
+            Dim response As String = Await ShowAsync("01/03/1901", "31/03/1901", fromDate, toDate)
             Assert.Contains("|updatePanel|UpdatePanel2|", response)
             Assert.Contains("|scriptStartupBlock|ScriptContentNoTags|alert('" & message & "');|", response)
             Assert.DoesNotContain("RwData", response)
@@ -49,23 +50,27 @@ Public Class PendingMedicineRequisitionTests
             "\s*<td>\s*Dr.\s*Test Doctor\s*</td>.*value=""TST-D1"".*value=""" & ipNumber & """"
     End Function
 
-    ' Presses Show as the browser does: a partial postback of UpdatePanel2 with the page's hidden fields.
-    Private Shared Async Function ShowAsync(fromDate As String, toDate As String) As Task(Of String)
+    ' Presses Show as the browser does, once for each pair of dates: a partial postback of UpdatePanel2 with the
+    ' hidden fields of the page or of the previous answer. Returns the last answer.
+    Private Shared Async Function ShowAsync(ParamArray dates As String()) As Task(Of String)
         Using client As New HttpClient()
-            Dim page As String = Await client.GetStringAsync(PageUrl)
-            Dim fields As New Dictionary(Of String, String) From {
-                {"ScriptManager1", "UpdatePanel2|btnShow"}, {"__EVENTTARGET", "btnShow"}, {"__EVENTARGUMENT", ""},
-                {"__ASYNCPOST", "true"}, {"txtReqFrom", fromDate}, {"txtReqTo", toDate}}
-            For Each hidden As Match In Regex.Matches(page, "name=""(__VIEWSTATE|__EVENTVALIDATION)"" id=""\1"" value=""([^""]*)""")
-                fields(hidden.Groups(1).Value) = hidden.Groups(2).Value
-            Next
-            Using request As New HttpRequestMessage(HttpMethod.Post, PageUrl)
-                request.Headers.Add("X-MicrosoftAjax", "Delta=true")
-                request.Content = New FormUrlEncodedContent(fields)
-                Using response As HttpResponseMessage = Await client.SendAsync(request)
-                    Return Await response.Content.ReadAsStringAsync()
+            Dim answer As String = Await client.GetStringAsync(PageUrl)
+            For pair As Integer = 0 To dates.Length - 1 Step 2
+                Dim fields As New Dictionary(Of String, String) From {
+                    {"ScriptManager1", "UpdatePanel2|btnShow"}, {"__EVENTTARGET", "btnShow"}, {"__EVENTARGUMENT", ""},
+                    {"__ASYNCPOST", "true"}, {"txtReqFrom", dates(pair)}, {"txtReqTo", dates(pair + 1)}}
+                For Each hidden As Match In Regex.Matches(answer, "(?:name=""|\|hiddenField\|)(__VIEWSTATE|__EVENTVALIDATION)(?:"" id=""\1"" value=""|\|)([^""|]*)")
+                    fields(hidden.Groups(1).Value) = hidden.Groups(2).Value
+                Next
+                Using request As New HttpRequestMessage(HttpMethod.Post, PageUrl)
+                    request.Headers.Add("X-MicrosoftAjax", "Delta=true")
+                    request.Content = New FormUrlEncodedContent(fields)
+                    Using response As HttpResponseMessage = Await client.SendAsync(request)
+                        answer = Await response.Content.ReadAsStringAsync()
+                    End Using
                 End Using
-            End Using
+            Next
+            Return answer
         End Using
     End Function
 
